@@ -4,12 +4,11 @@
 ''' </summary>
 Public Class Form1Tests
 
-    ''' <summary>Form1 shown, with the COM port picked and the address typed.</summary>
-    Private Shared Function Start(ByVal port As String, Optional ByVal address As String = "01") As Form1
+    ''' <summary>Form1 shown, with the COM port picked.</summary>
+    Private Shared Function Start(ByVal port As String) As Form1
         Dim form As New Form1()
         form.Show()
         Part(form, "cmbPort").Text = port
-        Part(form, "txtAddress").Text = address
         Return form
     End Function
 
