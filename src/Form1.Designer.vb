@@ -45,8 +45,8 @@ Partial Class Form1
         Me.txtDOValue = New System.Windows.Forms.TextBox
         Me.Label11 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.btnReadMF = New System.Windows.Forms.Button
+        Me.btnWriteMF = New System.Windows.Forms.Button
         Me.textBox2 = New System.Windows.Forms.TextBox
         Me.Panel1.SuspendLayout()
         Me.Panel2.SuspendLayout()
@@ -202,7 +202,7 @@ Partial Class Form1
         'Panel2
         '
         Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Panel2.Controls.Add(Me.Button1)
+        Me.Panel2.Controls.Add(Me.btnReadMF)
         Me.Panel2.Controls.Add(Me.btnRead)
         Me.Panel2.Controls.Add(Me.txtDIValue)
         Me.Panel2.Controls.Add(Me.Label9)
@@ -247,7 +247,7 @@ Partial Class Form1
         'Panel3
         '
         Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.Panel3.Controls.Add(Me.Button2)
+        Me.Panel3.Controls.Add(Me.btnWriteMF)
         Me.Panel3.Controls.Add(Me.btnWrite)
         Me.Panel3.Controls.Add(Me.txtDOValue)
         Me.Panel3.Controls.Add(Me.Label11)
@@ -289,25 +289,25 @@ Partial Class Form1
         Me.Label10.Size = New System.Drawing.Size(206, 27)
         Me.Label10.Text = "Click button to write data"
         '
-        'Button1
+        'btnReadMF
         '
-        Me.Button1.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Regular)
-        Me.Button1.ForeColor = System.Drawing.Color.Blue
-        Me.Button1.Location = New System.Drawing.Point(153, 84)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(164, 42)
-        Me.Button1.TabIndex = 23
-        Me.Button1.Text = "Read DI(HEX)_MF"
+        Me.btnReadMF.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Regular)
+        Me.btnReadMF.ForeColor = System.Drawing.Color.Blue
+        Me.btnReadMF.Location = New System.Drawing.Point(153, 84)
+        Me.btnReadMF.Name = "btnReadMF"
+        Me.btnReadMF.Size = New System.Drawing.Size(164, 42)
+        Me.btnReadMF.TabIndex = 23
+        Me.btnReadMF.Text = "Read DI(HEX)_MF"
         '
-        'Button2
+        'btnWriteMF
         '
-        Me.Button2.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Regular)
-        Me.Button2.ForeColor = System.Drawing.Color.Blue
-        Me.Button2.Location = New System.Drawing.Point(150, 80)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(164, 42)
-        Me.Button2.TabIndex = 26
-        Me.Button2.Text = "Write DO_MF"
+        Me.btnWriteMF.Font = New System.Drawing.Font("Tahoma", 14.0!, System.Drawing.FontStyle.Regular)
+        Me.btnWriteMF.ForeColor = System.Drawing.Color.Blue
+        Me.btnWriteMF.Location = New System.Drawing.Point(150, 80)
+        Me.btnWriteMF.Name = "btnWriteMF"
+        Me.btnWriteMF.Size = New System.Drawing.Size(164, 42)
+        Me.btnWriteMF.TabIndex = 26
+        Me.btnWriteMF.Text = "Write DO_MF"
         '
         'textBox2
         '
@@ -362,7 +362,7 @@ Partial Class Form1
     Friend WithEvents txtDOValue As System.Windows.Forms.TextBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnReadMF As System.Windows.Forms.Button
+    Friend WithEvents btnWriteMF As System.Windows.Forms.Button
     Private WithEvents textBox2 As System.Windows.Forms.TextBox
 End Class

@@ -86,7 +86,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnReadMF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadMF.Click
         Dim address As Integer
         Dim usChan As Integer
         Dim puwValue As UInt32 = 0
@@ -115,7 +115,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnWriteMF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteMF.Click
         Dim address As Integer
         Dim usChan As Integer
         Dim bReturn As Boolean

@@ -86,8 +86,8 @@ Public Class Form1Tests
             Click(form, "btnOpen")
             Part(form, "txtDIChannel").Text = "8"
             Part(form, "txtDOValue").Text = "3C"
-            Assert.Null(Click(form, "Button2"))
-            Assert.Null(Click(form, "Button1"))
+            Assert.Null(Click(form, "btnWriteMF"))
+            Assert.Null(Click(form, "btnReadMF"))
             Assert.Equal("3C", Part(form, "txtDIValue").Text)
             Click(form, "btnRead")
             Assert.Equal("3C", Part(form, "txtDIValue").Text)
