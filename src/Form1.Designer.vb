@@ -55,7 +55,7 @@ Partial Class Form1
         '
         'Panel1
         '
-        Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Panel1.BackColor = System.Drawing.Color.FromArgb(255, 255, 128)
         Me.Panel1.Controls.Add(Me.btnClose)
         Me.Panel1.Controls.Add(Me.btnOpen)
         Me.Panel1.Controls.Add(Me.txtDOChannel)
@@ -201,7 +201,7 @@ Partial Class Form1
         '
         'Panel2
         '
-        Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Panel2.BackColor = System.Drawing.Color.FromArgb(128, 255, 128)
         Me.Panel2.Controls.Add(Me.btnReadMF)
         Me.Panel2.Controls.Add(Me.btnRead)
         Me.Panel2.Controls.Add(Me.txtDIValue)
@@ -246,7 +246,7 @@ Partial Class Form1
         '
         'Panel3
         '
-        Me.Panel3.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Panel3.BackColor = System.Drawing.Color.FromArgb(255, 128, 128)
         Me.Panel3.Controls.Add(Me.btnWriteMF)
         Me.Panel3.Controls.Add(Me.btnWrite)
         Me.Panel3.Controls.Add(Me.txtDOValue)
